@@ -31,7 +31,7 @@ Public Class frmPreview
         Me.Hide()
     End Sub
 
-    Private Sub lblPre_Click(sender As System.Object, e As System.EventArgs) Handles lblPre.Click
+    Friend Sub lblPre_Click(sender As System.Object, e As System.EventArgs) Handles lblPre.Click
         Try
             Dim sURL As String = frmmain.LinkLabel1.Text
 

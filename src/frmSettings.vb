@@ -37,13 +37,7 @@ Partial Public Class frmSettings
 
                 ' The reset branch writes the default folders and never the label values, so a
                 ' folder picked in this session is not kept.
-                Using s As New System.IO.StreamWriter(strSetUpFile)
-                    s.Write("TXTIN-" & Application.StartupPath & "\documents\" & vbNewLine)
-                    s.Write("RTFIN-" & Application.StartupPath & "\documents\" & vbNewLine)
-                    s.Write("DOCIN-" & Application.StartupPath & "\documents\" & vbNewLine)
-                    s.Write("HTMOUT-" & Application.StartupPath & "\html\" & vbNewLine)
-                    s.Write("EXPORT-" & Application.StartupPath & "\html\" & vbNewLine)
-                End Using
+                writeDefaultIni(strSetUpFile)
                 Application.Restart()
             End If
         End If

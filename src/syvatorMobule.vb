@@ -615,6 +615,20 @@ Module syvatorMobule
 	End Function
 
 	''' <summary>
+	''' Writes the default folders beside the executable, one "KEY-path" line each. The first start
+	''' and frmSettings' reset both use it.
+	''' </summary>
+	Sub writeDefaultIni(ByVal strSetUpFile As String)
+		Using s As New System.IO.StreamWriter(strSetUpFile)
+			s.Write("TXTIN-" & Application.StartupPath & "\documents\" & vbNewLine)
+			s.Write("RTFIN-" & Application.StartupPath & "\documents\" & vbNewLine)
+			s.Write("DOCIN-" & Application.StartupPath & "\documents\" & vbNewLine)
+			s.Write("HTMOUT-" & Application.StartupPath & "\html\" & vbNewLine)
+			s.Write("EXPORT-" & Application.StartupPath & "\html\" & vbNewLine)
+		End Using
+	End Sub
+
+	''' <summary>
 	''' Hides the menu and shows the blocking panel so no other action starts mid-conversion.
 	''' </summary>
 	Private Sub turnOffButtons()

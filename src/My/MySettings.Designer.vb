@@ -39,4 +39,15 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.syvator.My.MySettings
+            Get
+                Return Global.syvator.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
