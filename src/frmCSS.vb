@@ -134,7 +134,7 @@ Public Class frmCSS
         If Me.CheckBox1.Checked = True Then tableBorder = "1"
 
         'set the size of table attached to margin by width equal to  margins
-        tableTDWidthPer = Val(Me.NumericUpDown1.Text)
+        tableTDWidthPer = Me.NumericUpDown1.Value
         tableMargin = tableTDWidthPer / 2
         tableTDWidthPer = 100 - tableTDWidthPer
         tableMarginString = tableTDWidthPer.ToString
@@ -246,8 +246,6 @@ Public Class frmCSS
 
         'This routine places the existing css into the html position for review 
         'it allows the current css to be used/edited
-
-        Me.Tag = "loaded"
 
         ' build.html is rewritten on each load, while build.css is only read.
         Dim In_location As String = Application.StartupPath & "\files\build.html"
@@ -407,6 +405,9 @@ nextLine:
 
         End Using
 
+        ' Set only now, so that the values read from build.css above do not rebuild the preview
+        ' and clear ListBox1 while it is being filled.
+        Me.Tag = "loaded"
         WebBrowser1.Navigate(In_location)
 
     End Sub
