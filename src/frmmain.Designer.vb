@@ -100,7 +100,6 @@ Partial Class frmmain
         Me.lblInputFile.Size = New System.Drawing.Size(12, 19)
         Me.lblInputFile.TabIndex = 3
         Me.lblInputFile.Text = ""
-        Me.lblInputFile.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'btnBrowseCSS
         '
@@ -124,7 +123,6 @@ Partial Class frmmain
         Me.lblCSS.Size = New System.Drawing.Size(12, 19)
         Me.lblCSS.TabIndex = 5
         Me.lblCSS.Text = ""
-        Me.lblCSS.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'chkCSS
         '
@@ -215,7 +213,6 @@ Partial Class frmmain
         Me.lblOutputFile.Size = New System.Drawing.Size(12, 19)
         Me.lblOutputFile.TabIndex = 13
         Me.lblOutputFile.Text = ""
-        Me.lblOutputFile.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'btnPreview
         '
