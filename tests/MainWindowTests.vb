@@ -42,6 +42,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CancelStopsRtfConversionBeforeThePage()
+        Dim main As frmmain = MainWindow()
+        File.Copy(Path.Combine(Here, "documents", "sim1.rtf"), Path.Combine(Here, "documents", "halted.rtf"), True)
+        main.loadInput(Path.Combine(Here, "documents", "halted.rtf"))
+        Dim cancel As EventHandler = Sub() If main.btnCancelRTF.Visible Then main.btnCancelRTF.PerformClick()
+        AddHandler main.lblProgress.TextChanged, cancel
+        Try
+            main.btnCreate.PerformClick()
+        Finally
+            RemoveHandler main.lblProgress.TextChanged, cancel
+        End Try
+        Assert.False(File.Exists(Path.Combine(Here, "html", "halted.html")))
+        Assert.True(main.btnCreate.Enabled)
+        Assert.True(main.MenuStrip1.Visible)
+    End Sub
+
+    <Fact>
     Public Sub PreviewWritesIntoTempAndOpensPreview()
         Dim main As frmmain = LoadText("glance.txt", False, False, False, "a line")
         main.btnPreview.PerformClick()
