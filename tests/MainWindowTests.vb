@@ -45,6 +45,7 @@ Public Class MainWindowTests
     Public Sub CancelStopsRtfConversionBeforeThePage()
         Dim main As frmmain = MainWindow()
         File.Copy(Path.Combine(Here, "documents", "sim1.rtf"), Path.Combine(Here, "documents", "halted.rtf"), True)
+        File.Delete(Path.Combine(Here, "html", "halted.html"))
         main.loadInput(Path.Combine(Here, "documents", "halted.rtf"))
         Dim cancel As EventHandler = Sub() If main.btnCancelRTF.Visible Then main.btnCancelRTF.PerformClick()
         AddHandler main.lblProgress.TextChanged, cancel
