@@ -29,7 +29,9 @@ Public Class MainWindowTests
         Assert.Contains("<h1>Sim1</h1>", page)
         Assert.Contains("<tr><td class='main'><p>" & vbCrLf & "<span style=""font-family: ", page)
         Assert.Contains("<strong>bold words</strong>", page)
-        Assert.Contains("<i>italic words</i>", page)
+        ' Mono wraps the box's first line after "italic " on some machines, and gives the space at a wrap no colour.
+        Assert.Contains("<i>italic", page)
+        Assert.Contains("words</i>.", page)
         Assert.Contains("</span><span style=""font-family: ", page)
         For Each folder As String In {"html", "temp"}
             Using picture As Image = Image.FromFile(Path.Combine(Here, folder, "sim1_rtf1.jpg"))
