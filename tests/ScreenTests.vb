@@ -30,12 +30,15 @@ Public Class ScreenTests
         Assert.Contains(Here & "\documents\sim1.rtf", listed)
         Assert.Contains(Here & "\html\listed.html", listed)
         Assert.Contains(Here & "\css\listed.css", listed)
+        Assert.Contains(Here & "\files\contents.php", listed)
 
         Dim exportFolder As String = Path.Combine(Here, "export")
         Directory.CreateDirectory(exportFolder)
+        File.Delete(Path.Combine(exportFolder, "contents.php"))
         settings.lblExport.Text = exportFolder & "\"
         settings.btmExportFiles.PerformClick()
         Assert.True(File.Exists(Path.Combine(exportFolder, "listed.html")))
+        Assert.Equal(File.ReadAllText(Path.Combine(Here, "files", "contents.php")), File.ReadAllText(Path.Combine(exportFolder, "contents.php")))
         Assert.Equal("Export completed " & listed.Count(Function(f) f.Contains(".html")) & " file(s) copied", settings.lblCopiedSoFar.Text)
 
         settings.chkHtml.Checked = True
