@@ -38,6 +38,9 @@ Module syvatorMobule
 		End If
 
 
+		If data.Contains("Â¦") Then
+			data = data.Replace("Â¦", "")
+		End If
 		If data.Contains("Â") Then
 			data = data.Replace("Â", """")
 		End If
@@ -50,9 +53,6 @@ Module syvatorMobule
 			data = data.Replace("Ã¢â‚¬", "")
 		End If
 
-		If data.Contains("Â¦") Then
-			data = data.Replace("Â¦", "")
-		End If
 		If data.Contains("Å") Then
 			data = data.Replace("Å", "")
 		End If
@@ -209,7 +209,7 @@ Module syvatorMobule
 				System.Windows.Forms.Application.DoEvents()
 				frmmain.lblProgress.Text = p.ToString + " of " + lastload.ToString + Space(10)
 				frmmain.lblProgress.Refresh()
-				data = cltemp(p)
+				data = cltemp(p).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
 
 
 				If addIndents And firstFind And data <> "" Then
@@ -253,7 +253,7 @@ Module syvatorMobule
 		frmmain.LinkLabel1.Text = outPutfileName
 		' Output written under a temp folder is a preview, so it opens in the preview form instead
 		' of being left as a finished file.
-		If outPutfileName.Contains("\temp") Then
+		If outPutfileName.Contains("\temp\") Then
 			frmmain.lblProgress.Visible = False
 			frmPreview.lblPreview.Text = "Preview: " & outPutfileName
 			frmPreview.WebBrowser1.Navigate(outPutfileName)
@@ -307,7 +307,7 @@ Module syvatorMobule
 		End Using
 		frmmain.lblProgress.Text = outputfile + " conmpleted"
 		frmmain.LinkLabel1.Text = outputfile
-		If outputfile.Contains("\temp") Then
+		If outputfile.Contains("\temp\") Then
 			frmmain.lblProgress.Visible = False
 			frmPreview.Show()
 			frmPreview.lblPreview.Text = "Preview " + outputfile
@@ -377,7 +377,7 @@ Module syvatorMobule
 		Dim strCSS As String = ""
 
 
-		If Box.Text.Length = 0 Then Return "Er... I have nothing to do"
+		If Box.Text.Length = 0 Then turnOnButtons() : Return "Er... I have nothing to do"
 
 		StartPosition = 0
 		StartLength = Box.TextLength
@@ -391,7 +391,7 @@ Module syvatorMobule
 
 		Dim PictureNo As Integer = 1
 		Dim rgb As System.Drawing.Color = Box.SelectionColor
-		oldColor = rgb.ToKnownColor.ToString
+		oldColor = If(rgb.ToKnownColor = 0, ConvertRGBToHTMLColor(rgb.R, rgb.G, rgb.B), rgb.ToKnownColor.ToString)
 		IsBold = Box.SelectionFont.Bold
 		IsItalic = Box.SelectionFont.Italic
 		IsUnderline = Box.SelectionFont.Underline
@@ -403,9 +403,11 @@ Module syvatorMobule
 				"font-size: " & CStr(fontsize) & "pt; " & _
 				"color: " & oldColor & """>"
 
+		If IsStrikethru Then HTML += "<strike>"
+		If IsUnderline Then HTML += "<u>"
 		If IsBold Then HTML += "<strong>"
 		If IsItalic Then HTML += "<i>"
-		HTML += Box.Text.Substring(0, 1)
+		HTML += Box.Text.Substring(0, 1).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
 
 		frmmain.btnCancelRTF.Visible = True
 		For I = 2 To Box.Text.Length
@@ -462,13 +464,13 @@ Module syvatorMobule
 
 
 			rgb = Box.SelectionColor
-			If Not rgb.ToKnownColor.ToString = oldColor Or _
+			If Not If(rgb.ToKnownColor = 0, ConvertRGBToHTMLColor(rgb.R, rgb.G, rgb.B), rgb.ToKnownColor.ToString) = oldColor Or _
 				Not Box.SelectionFont.FontFamily.Name = fontname Or _
 				Not Box.SelectionFont.Size = fontsize Then
 
 				strCSS = "</span><span style=""" & _
 					  "font-family: " & Box.SelectionFont.FontFamily.Name & "; " & _
-					  "font-size: " & Box.SelectionFont.Size & "pt; " & _
+					  "font-size: " & Box.SelectionFont.Size.ToString(Globalization.CultureInfo.InvariantCulture) & "pt; " & _
 					  "color: " & Box.SelectionColor.ToKnownColor.ToString() & """>"
 
 
@@ -484,7 +486,7 @@ Module syvatorMobule
 					Dim hexcolour As String = ConvertRGBToHTMLColor(r, g, b)
 					strCSS = "</span><span style=""" & _
 					"font-family: " & Box.SelectionFont.FontFamily.Name & "; " & _
-					"font-size: " & Box.SelectionFont.Size & "pt; " & _
+					"font-size: " & Box.SelectionFont.Size.ToString(Globalization.CultureInfo.InvariantCulture) & "pt; " & _
 					"color: " & hexcolour & """>"
 				End If
 				HTML += strCSS
@@ -521,10 +523,10 @@ Module syvatorMobule
 			End If
 			' Mid is 1-based, so this is the same character the Substring call at I - 1 tested
 			' above.
-			HTML += Mid(Box.Text, I, 1)
+			HTML += Mid(Box.Text, I, 1).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
 
 			' The current character's state becomes the baseline for comparing the next character.
-			oldColor = Box.SelectionColor.ToKnownColor.ToString()
+			oldColor = If(rgb.ToKnownColor = 0, ConvertRGBToHTMLColor(rgb.R, rgb.G, rgb.B), rgb.ToKnownColor.ToString)
 			IsBold = Box.SelectionFont.Bold
 			IsItalic = Box.SelectionFont.Italic
 			IsUnderline = Box.SelectionFont.Underline

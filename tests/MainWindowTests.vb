@@ -6,7 +6,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub CreateTurnsTextIntoStyledPage()
         File.WriteAllText(Path.Combine(Here, "css", "plain.css"), "p{color:#123456;}")
-        Dim main As frmmain = LoadText("story.txt", True, False, False, "first line", "Itâ€™s second", "", "third")
+        Dim main As frmmain = LoadText("story.txt", True, False, False, "first line", "Itâ€™s second", "", "third", "a <b> & c")
         main.lblCSS.Tag = Path.Combine(Here, "css") & "\"
         main.lblCSS.Text = "plain.css"
         main.chkCSS.Checked = False
@@ -15,7 +15,7 @@ Public Class MainWindowTests
         Dim page As String = File.ReadAllText(Path.Combine(Here, "html", "story.html"))
         Assert.Contains("<style type='text/css'>" & vbCrLf & "p{color:#123456;}</style>", page)
         Assert.Contains("<h1>Story</h1>", page)
-        Assert.Contains("<p>" & Indent & "first line<br>" & vbCrLf & "It's second<br>" & vbCrLf & "<p>" & vbCrLf & Indent & "third<br>" & vbCrLf & "</td>", page)
+        Assert.Contains("<p>" & Indent & "first line<br>" & vbCrLf & "It's second<br>" & vbCrLf & "<p>" & vbCrLf & Indent & "third<br>" & vbCrLf & "a &lt;b&gt; &amp; c<br>" & vbCrLf & "</td>", page)
         Assert.EndsWith("html\story.html", main.LinkLabel1.Text)
     End Sub
 
@@ -41,6 +41,23 @@ Public Class MainWindowTests
         Next
         Assert.False(main.btnCancelRTF.Visible)
         Assert.True(main.btnCreate.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub RtfPageKeepsCustomColoursFirstUnderlineAndMarkupCharacters()
+        Dim main As frmmain = MainWindow()
+        File.WriteAllText(Path.Combine(Here, "documents", "empty.rtf"), "{\rtf1}")
+        main.loadInput(Path.Combine(Here, "documents", "empty.rtf"))
+        main.btnCreate.PerformClick()
+        Assert.True(main.btnCreate.Enabled)
+        Assert.True(main.MenuStrip1.Visible)
+
+        File.WriteAllText(Path.Combine(Here, "documents", "marks.rtf"), "{\rtf1{\colortbl;\red10\green20\blue30;\red40\green50\blue60;}\cf1\ul a<b\ul0  & \cf2 c>d}")
+        main.loadInput(Path.Combine(Here, "documents", "marks.rtf"))
+        main.btnCreate.PerformClick()
+        Dim page As String = File.ReadAllText(Path.Combine(Here, "html", "marks.html"))
+        Assert.Contains("color: #0A141E""><u>a&lt;b</u> &amp; </span><span", page)
+        Assert.Contains("color: #28323C"">c&gt;d</span>", page)
     End Sub
 
     <Fact>
