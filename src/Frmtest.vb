@@ -14,15 +14,26 @@ Public Class Frmtest
     <DllImport("user32.dll", EntryPoint:="GetClipboardData", CharSet:=CharSet.Auto, SetLastError:=True)> Private Shared Function GetClipboardData(ByVal uFormat As Integer) As IntPtr
     End Function
 
+    <DllImport("user32.dll", EntryPoint:="CloseClipboard", SetLastError:=True)> Private Shared Function CloseClipboard() As Boolean
+    End Function
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Copies only the current selection to the clipboard.
         RichTextBox1.Copy()
 
         ' The clipboard must be open before reading its data handle.
         If OpenClipboard(Me.Handle) Then
-            ' True makes the Metafile own and delete the handle.
-            Dim m As New Metafile(GetClipboardData(CF_ENHMETAFILE), True)
-            m.Save(Application.StartupPath + "\documents\sim1.jpg", ImageFormat.Jpeg)
+            Try
+                ' A selection without a picture leaves no enhanced metafile, and a zero handle.
+                Dim hEmf As IntPtr = GetClipboardData(CF_ENHMETAFILE)
+                If hEmf <> IntPtr.Zero Then
+                    ' The clipboard keeps the handle, so False stops the Metafile deleting it.
+                    Dim m As New Metafile(hEmf, False)
+                    m.Save(Application.StartupPath + "\documents\sim1.jpg", ImageFormat.Jpeg)
+                End If
+            Finally
+                CloseClipboard()
+            End Try
         End If
     End Sub
 
