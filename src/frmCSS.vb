@@ -162,14 +162,14 @@ Public Class frmCSS
         ' which is rounded to 0.8em.
         fSize = size / 16
         rounded = Math.Round(fSize, 1)
-        h1Size = rounded.ToString & "em"
+        h1Size = rounded.ToString(Globalization.CultureInfo.InvariantCulture) & "em"
 
         S = Strip(pFont)
         size = CLng(Val(S))
 
         fSize = size / 16
         rounded = Math.Round(fSize, 1)
-        pSize = rounded.ToString & "em"
+        pSize = rounded.ToString(Globalization.CultureInfo.InvariantCulture) & "em"
 
         'write out the new css files
         Try
@@ -234,10 +234,10 @@ Public Class frmCSS
 
             End Using
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Preview not written")
         End Try
 
-        ' Navigate runs even if writing failed, since the Catch above swallows the error.
+        ' Navigate runs even if writing failed, after the message above.
         WebBrowser1.Navigate(location)
 
     End Sub
@@ -309,7 +309,7 @@ Public Class frmCSS
                             ' The label text is restarted here. The size and weight lines that
                             ' follow it in writeCSS's order complete it, so that order has to be
                             ' kept.
-                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTitleFont.Text = "Demo"
+                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTitleFont.Text = "Demo" : Me.lblTitleFont.Font = New Font(ok, Me.lblTitleFont.Font.Size, Me.lblTitleFont.Font.Style)
 
                             If currentLine.Contains("font-size") Then
                                 Dim Line As String
@@ -339,7 +339,7 @@ Public Class frmCSS
                         If editStyle = "p" And currentLine.Length > 5 Then
                             If currentLine.Substring(0, 5) = "color" Then Me.lblTextColour.BackColor = System.Drawing.ColorTranslator.FromHtml(currentLine.Substring(6, 7))
                             If currentLine.Contains("background") Then Me.lblTextbackgroundColour.BackColor = System.Drawing.ColorTranslator.FromHtml(currentLine.Substring(17, 7))
-                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTextFont.Text = "The text" : Me.lblTextFont.Font = New Font(Me.lblTextFont.Font, FontStyle.Regular)
+                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTextFont.Text = "The text" : Me.lblTextFont.Font = New Font(ok, Me.lblTextFont.Font.Size, FontStyle.Regular)
 
                             If currentLine.Contains("font-size") Then
                                 Dim Line As String
@@ -376,7 +376,7 @@ Public Class frmCSS
                             If currentLine.Contains("border") Then
                                 Dim Line As String
                                 Me.CheckBox1.Checked = False
-                                Line = currentLine.Substring(8, 1)
+                                Line = currentLine.Substring(7, 2).Trim
                                 If Line = "1" Then Me.CheckBox1.Checked = True
 
                             End If
@@ -435,7 +435,7 @@ nextLine:
             ' family from this Font and the size from the label text.
             Me.lblTitleFont.Font = New Font(ff, 8, FontStyle.Bold)
 
-            anyFont = "Demo {size " & fs.ToString & ", "
+            anyFont = "Demo {size " & fs.ToString(Globalization.CultureInfo.InvariantCulture) & ", "
 
             If bb = True Then
                 anyFont = anyFont & "BOLD}"
@@ -486,7 +486,7 @@ nextLine:
             ' text.
             Me.lblTextFont.Font = New Font(ff, 8, FontStyle.Bold)
 
-            anyFont = "Text {size " & fs.ToString & ", "
+            anyFont = "Text {size " & fs.ToString(Globalization.CultureInfo.InvariantCulture) & ", "
 
             If bb = True Then
                 anyFont = anyFont & "BOLD}"

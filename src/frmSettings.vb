@@ -38,6 +38,7 @@ Partial Public Class frmSettings
                 ' The reset branch writes the default folders and never the label values, so a
                 ' folder picked in this session is not kept.
                 writeDefaultIni(strSetUpFile)
+                Me.Tag = ""
                 Application.Restart()
             End If
         End If
@@ -46,8 +47,7 @@ Partial Public Class frmSettings
         If Me.Tag = "changed" Then
             Dim result = MessageBox.Show("Save alterations?" & vbNewLine & "Syvator will restart after data save", "Changed data", MessageBoxButtons.YesNo)
             If result = DialogResult.Yes Then
-                ' A failed write is swallowed, so the form closes with nothing saved and no
-                ' message.
+                ' A failed write is shown, and the form stays open with the changes.
                 Try
                     Using s As New System.IO.StreamWriter(strSetUpFile)
                         s.Write("TXTIN-" & lblTxtIn.Text & vbNewLine)
@@ -59,6 +59,8 @@ Partial Public Class frmSettings
                     Application.Restart()
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Changed data")
+                    Exit Sub
                 End Try
             End If
 
@@ -72,7 +74,7 @@ Partial Public Class frmSettings
         Me.Tag = ""
         ListBox1.Items.Clear()
         ' Each path is joined directly to a file name, so the label must end in a backslash. An
-        ' empty label or a missing folder makes DirectoryInfo or GetFiles throw.
+        ' empty label makes DirectoryInfo throw; a missing folder lists nothing.
         getFiles(lblTxtIn.Text, ".txt")
         getFiles(lblDocIn.Text, ".doc")
         getFiles(lblRtfIn.Text, ".rtf")
@@ -84,6 +86,7 @@ Partial Public Class frmSettings
     End Sub
     Private Sub getFiles(ByVal folder As String, ByVal ext As String)   'add fle list to listbox
         Dim DI_1 As New IO.DirectoryInfo(folder)
+        If Not DI_1.Exists Then Exit Sub
         Dim allFiles() As IO.FileInfo = DI_1.GetFiles
         For Each FI_1 As IO.FileInfo In allFiles
             ' This matches the text anywhere in the name, not just the extension, so ".doc" also
@@ -112,8 +115,6 @@ Partial Public Class frmSettings
         Dim strLabel As String
         Dim strInstruction As String = ""
         Dim strOldLocation As String = ""
-        ' A cancelled or refused pick also clears a "changed" flag set by an earlier pick.
-        Me.Tag = ""
         If sender Is btnChangeTxt Then
             strOldLocation = lblTxtIn.Text
             strInstruction = ".txt input"
