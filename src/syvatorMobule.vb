@@ -6,20 +6,12 @@ Imports System.IO
 Module syvatorMobule
 	Public curPosition As Integer = 1
 
-	Function convertCurly(ByVal data As String)
-		Dim replyData As String = ""
-		If data.Contains("â„¢") Then
-			data = data.Replace("â„¢", "'")
-		End If
+	Function convertCurly(ByVal data As String) As String
 		If data.Contains("â„¢") Then
 			data = data.Replace("â„¢", "'")
 		End If
 		If data.Contains("â€™") Then
 			data = data.Replace("â€™", "'")
-		End If
-
-		If data.Contains("Ã¢â‚¬â„¢") Then
-			data = data.Replace("Ã¢â‚¬â„¢", "'")
 		End If
 
 		If data.Contains("Ã¢â‚¬â„¢") Then
@@ -59,8 +51,7 @@ Module syvatorMobule
 		If data.Contains("Ëœ") Then
 			data = data.Replace("Ëœ", "")
 		End If
-		replyData = data
-		Return replyData
+		Return data
 	End Function
 
 	''' <summary>
@@ -132,11 +123,7 @@ Module syvatorMobule
 		Dim s As Integer = fileName.LastIndexOf("\") + 1
 		Dim e As Integer = fileName.LastIndexOf(".")
 
-		Dim t As String = ""
-
-		t = fileName.Substring(s, e - s)
-
-		Return t
+		Return fileName.Substring(s, e - s)
 	End Function
 
 	Function getBody(ByVal filename As String) As String
@@ -157,7 +144,7 @@ Module syvatorMobule
 			CSSData = frmmain.lblCSS.Tag + frmmain.lblCSS.Text
 		End If
 
-		Dim inputFile As Object = frmmain.lblInputFile.Tag + frmmain.lblInputFile.Text
+		Dim inputFile As String = frmmain.lblInputFile.Tag + frmmain.lblInputFile.Text
 
 		Dim t As String = getTitle(inputFile)
 		' Capitalises the first letter. An empty title throws here.
@@ -167,8 +154,6 @@ Module syvatorMobule
 
 		Dim css As String = getCSS(CSSData)
 		Dim data As String = ""
-		Dim pdata As String = ""
-		Dim justDoneP As Boolean = True
 
 		Dim removeblanks As Boolean = False
 		If frmmain.chkRemoveBlanks.Checked Then removeblanks = True
@@ -279,7 +264,6 @@ Module syvatorMobule
 		Dim css As String = getCSS(CSSData)
 		If frmmain.chkCSS.Checked Then css = ""
 
-		Dim pdata As String = ""
 		Dim data As String = createHTMLfromRTFBox(frmmain.RichTextBox1)
 		' Real output always begins with "<span", so it can never equal this marker. An empty box
 		' returns a message string instead, and that string is written as the page body.
@@ -338,12 +322,8 @@ Module syvatorMobule
 			Dim filename As String = outputLocation + inputFile + picNo.ToString + ".jpg"
 			Dim tempFilename As String = Application.StartupPath + "\temp\" + inputFile + picNo.ToString + ".jpg"
 
-			Dim Iw As Integer = inode.Width
-			Dim Ih As Integer = inode.Height
-
 			inode.SaveImage(filename)
 			inode.SaveImage(tempFilename)
-			Dim c As Integer = 0
 			picNo = picNo + 1
 
 		Next
@@ -359,7 +339,6 @@ Module syvatorMobule
 
 		Dim IsBold, IsItalic, IsUnderline, IsStrikethru As Boolean
 		Dim I As Integer
-		Dim lineBreaks As Long
 		Dim StartPosition As Long
 		Dim StartLength As Long
 
@@ -367,11 +346,6 @@ Module syvatorMobule
 		Dim inputlocation As Object = frmmain.lblInputFile.Tag
 		Dim outputLocation As Object = frmmain.lblOutputFile.Tag
 		getIm(inputfile, inputlocation, outputLocation)
-
-		Dim finalString As String
-		Dim imageCount As Integer = 0
-		Dim path As String = frmmain.lblOutputFile.Text
-		Dim imgPath As String = ""
 
 		Dim oldColor As String
 		Dim strCSS As String = ""
@@ -385,9 +359,7 @@ Module syvatorMobule
 		Box.Select(0, 1)
 		Dim fontname As String
 		Dim HTML As String = ""
-		inputfile = frmmain.lblInputFile.Text
 		inputfile = inputfile.Replace(".", "_")
-		outputLocation = frmmain.lblOutputFile.Tag
 
 		Dim PictureNo As Integer = 1
 		Dim rgb As System.Drawing.Color = Box.SelectionColor
@@ -424,16 +396,14 @@ Module syvatorMobule
 			End If
 
 			Box.Select(I - 1, 1)
-			If Box.Text.Substring(I - 1, 1) = Convert.ToChar(10) Then
+			If Box.Text.Substring(I - 1, 1) = vbLf Then
 				HTML += "<br>"
-				lineBreaks = lineBreaks + 1
 			End If
 
 			If Box.SelectionType = RichTextBoxSelectionTypes.Object Then
 
 				Dim w As Double = 0
 				Dim h As Double = 0
-				Dim dims As String = Box.SelectedRtf.ToString
 
 				' The 14-character slice holds the 9-character keyword plus up to 5 following
 				' characters, and only digits are kept. For example, "\picwgoal2880\" gives 2880
@@ -450,10 +420,6 @@ Module syvatorMobule
 
 				Dim newworkingWidth As Integer = CInt(Compatibility.VB6.TwipsToPixelsX(w))
 				Dim ih As Integer = CInt(Compatibility.VB6.TwipsToPixelsY(h))
-				If ih = 100 Then
-					Dim co As Integer = 0
-				End If
-				Dim c1 As Integer = 0
 
 				' The name and number follow the same scheme getIm uses for saved pictures, so the
 				' page expects the image files in the same folder as the page.
@@ -536,11 +502,6 @@ Module syvatorMobule
 
 		Next
 
-		If IsBold Then HTML += ""
-		If IsItalic Then HTML += ""
-		If IsUnderline Then HTML += ""
-		If IsStrikethru Then HTML += ""
-
 		HTML += "</span>"
 		' Restores the selection to the whole text after the per-character selections.
 		Box.Select(StartPosition, StartLength)
@@ -558,9 +519,9 @@ Module syvatorMobule
 	ByVal iGreenColor As Integer, ByVal iBlueColor As Integer) As String
 		' Convert the color value passed in into its hexadecimal equivalent
 		' and format it to be the proper length.
-		Dim iRedColorHex As String = Integer.Parse(iRedColor).ToString("X")
-		Dim iGreenColorHex As String = Integer.Parse(iGreenColor).ToString("X")
-		Dim iBlueColorHex As String = Integer.Parse(iBlueColor).ToString("X")
+		Dim iRedColorHex As String = iRedColor.ToString("X")
+		Dim iGreenColorHex As String = iGreenColor.ToString("X")
+		Dim iBlueColorHex As String = iBlueColor.ToString("X")
 		If iRedColorHex.Length < 2 Then
 			iRedColorHex = "0" + (iRedColorHex)
 		End If
@@ -596,7 +557,7 @@ Module syvatorMobule
 	''' Lines are joined with commas and hyphens also become commas. For example, "x-1" and "y" give
 	''' "x,1,y,". A missing file throws before the Try is reached.
 	''' </summary>
-	Function getIni()
+	Function getIni() As String
 		Dim settings As String = ""
 		Dim textLine As String
 		Dim fileName As String = Application.StartupPath + "\files\syvator.nqd"
@@ -611,9 +572,7 @@ Module syvatorMobule
 			End Try
 		End Using
 
-		Dim newS As String = settings.Replace("-", ",")
-		Dim s As Integer = 0
-		Return newS
+		Return settings.Replace("-", ",")
 	End Function
 
 	''' <summary>
