@@ -56,18 +56,13 @@ Public Class frmCSS
     End Sub
 
 #Region "Routines"
-    Private Function colorToHtmlCode(ByVal col As Color) As Object
-        Dim tempCol As String
-        Dim clrHtml As String
-
+    Private Function colorToHtmlCode(ByVal col As Color) As String
         ' ToArgb gives AARRGGBB, and skipping the first two hex digits drops alpha. For red,
         ' FFFF0000 becomes "#FF0000".
-        tempCol = col.ToArgb().ToString("X8").Substring(2, 6)
-        clrHtml = "#" & tempCol
-        Return clrHtml
+        Return "#" & col.ToArgb().ToString("X8").Substring(2, 6)
     End Function
 
-    Private Shared Function Strip(ByVal value As String) As Object
+    Private Shared Function Strip(ByVal value As String) As String
 
         Dim result As String
         Dim matches As MatchCollection
@@ -109,7 +104,6 @@ Public Class frmCSS
         Dim pSize As String
         Dim pBold As String
         Dim pFont As String
-        Dim pBackColour As String
         Dim pColour As String
         Dim pFamily As String
 
@@ -248,31 +242,30 @@ Public Class frmCSS
         'it allows the current css to be used/edited
 
         ' build.html is rewritten on each load, while build.css is only read.
-        Dim In_location As String = Application.StartupPath & "\files\build.html"
-        Dim Out_location As String = Application.StartupPath & "\files\build.css" ' only used to store current settings at load
+        Dim previewLocation As String = Application.StartupPath & "\files\build.html"
+        Dim cssLocation As String = Application.StartupPath & "\files\build.css" ' only used to store current settings at load
 
         Dim currentLine As String
         Dim aLine As String
         Dim editStyle As String
-        Dim ok As String
-        Dim v As Integer
+        Dim family As String
 
-        lblCurrecntCSS.Text = Out_location
+        lblCurrecntCSS.Text = cssLocation
 
         editStyle = "nowt"
         'start at top and try to redefine each style
 
-        ok = ""
+        family = ""
         aLine = ""
         ListBox1.Items.Clear()
 
-        Using sw As StreamWriter = New StreamWriter(In_location)
+        Using sw As StreamWriter = New StreamWriter(previewLocation)
 
             sw.Write("<html><head><meta http-equiv='Content-Type' content='text/html; charset=UTF-8'><style type='text/css'>" & vbCrLf)
 
             ' build.css is opened outside the Try, so a missing file raises out of this routine
             ' and so out of Load.
-            Using sr As StreamReader = New StreamReader(Out_location)
+            Using sr As StreamReader = New StreamReader(cssLocation)
 
                 Try
                     ' The loop has no exit test. At end of file ReadLine returns Nothing, the next
@@ -309,7 +302,7 @@ Public Class frmCSS
                             ' The label text is restarted here. The size and weight lines that
                             ' follow it in writeCSS's order complete it, so that order has to be
                             ' kept.
-                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTitleFont.Text = "Demo" : Me.lblTitleFont.Font = New Font(ok, Me.lblTitleFont.Font.Size, Me.lblTitleFont.Font.Style)
+                            If currentLine.Contains("family") Then family = currentLine.Substring(12) : family = family.Replace(";", "") : Me.lblTitleFont.Text = "Demo" : Me.lblTitleFont.Font = New Font(family, Me.lblTitleFont.Font.Size, Me.lblTitleFont.Font.Style)
 
                             If currentLine.Contains("font-size") Then
                                 Dim Line As String
@@ -339,7 +332,7 @@ Public Class frmCSS
                         If editStyle = "p" And currentLine.Length > 5 Then
                             If currentLine.Substring(0, 5) = "color" Then Me.lblTextColour.BackColor = System.Drawing.ColorTranslator.FromHtml(currentLine.Substring(6, 7))
                             If currentLine.Contains("background") Then Me.lblTextbackgroundColour.BackColor = System.Drawing.ColorTranslator.FromHtml(currentLine.Substring(17, 7))
-                            If currentLine.Contains("family") Then ok = currentLine.Substring(12) : ok = ok.Replace(";", "") : Me.lblTextFont.Text = "The text" : Me.lblTextFont.Font = New Font(ok, Me.lblTextFont.Font.Size, FontStyle.Regular)
+                            If currentLine.Contains("family") Then family = currentLine.Substring(12) : family = family.Replace(";", "") : Me.lblTextFont.Text = "The text" : Me.lblTextFont.Font = New Font(family, Me.lblTextFont.Font.Size, FontStyle.Regular)
 
                             If currentLine.Contains("font-size") Then
                                 Dim Line As String
@@ -388,7 +381,6 @@ Public Class frmCSS
                     End While
 
                 Catch ex As Exception
-                    v = 0
                     ' GoTo leaves both Using blocks, so the first writer on build.html is closed
                     ' before the file is reopened below in append mode.
                     GoTo nextLine
@@ -398,7 +390,7 @@ Public Class frmCSS
         End Using
 
 nextLine:
-        Using sw As StreamWriter = New StreamWriter(In_location, True)
+        Using sw As StreamWriter = New StreamWriter(previewLocation, True)
             sw.Write("</style><body><table><tr><td class='title'><h1>Demo</h1></td></tr><tr><td class='main'>" & vbCrLf)
             sw.Write("<p>this is a standard text document.. Enter =1<br>this should be line 2 enter=2<br><br>this should be line 4<br></td></tr></table>" & vbCrLf)
             sw.Write("</body></html>")
@@ -408,7 +400,7 @@ nextLine:
         ' Set only now, so that the values read from build.css above do not rebuild the preview
         ' and clear ListBox1 while it is being filled.
         Me.Tag = "loaded"
-        WebBrowser1.Navigate(In_location)
+        WebBrowser1.Navigate(previewLocation)
 
     End Sub
 
@@ -418,8 +410,6 @@ nextLine:
     Private Sub lblTitleFont_Click(sender As Object, e As System.EventArgs) Handles lblTitleFont.Click
         Dim fs As Single
         Dim bb As Boolean
-        Dim uu As Boolean
-        Dim ss As Boolean
         Dim ff As FontFamily
         Dim anyFont As String
 
@@ -428,8 +418,6 @@ nextLine:
             fs = FontDialog1.Font.Size
             ff = FontDialog1.Font.FontFamily
             bb = FontDialog1.Font.Bold
-            uu = FontDialog1.Font.Underline
-            ss = FontDialog1.Font.Strikeout
 
             ' The label keeps the chosen family at a fixed 8pt so it fits. writeCSS reads the
             ' family from this Font and the size from the label text.
@@ -469,8 +457,6 @@ nextLine:
     Private Sub lblTextFont_Click(sender As System.Object, e As System.EventArgs) Handles lblTextFont.Click
         Dim fs As Single
         Dim bb As Boolean
-        Dim uu As Boolean
-        Dim ss As Boolean
         Dim ff As FontFamily
         Dim anyFont As String
 
@@ -479,8 +465,6 @@ nextLine:
             fs = FontDialog1.Font.Size
             ff = FontDialog1.Font.FontFamily
             bb = FontDialog1.Font.Bold
-            uu = FontDialog1.Font.Underline
-            ss = FontDialog1.Font.Strikeout
 
             ' As for the title, the family lives in the label Font and the size and weight in its
             ' text.
@@ -535,7 +519,6 @@ nextLine:
 
     Private Sub lblBorderColour_Click(sender As System.Object, e As System.EventArgs) Handles lblBorderColour.Click
         Dim backColour As System.Drawing.Color
-        Dim k As Integer
 
         If cDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.lblBorderColour.BackColor = cDialog.Color
@@ -544,7 +527,6 @@ nextLine:
                 backColour = System.Drawing.ColorTranslator.FromHtml("#808081")
                 Me.lblBorderColour.BackColor = backColour
             End If
-            k = 0
             Me.Button1.PerformClick()
         End If
     End Sub
@@ -622,11 +604,6 @@ nextLine:
 
                 Next
             End Using
-
-            If fs IsNot Nothing Then
-                Dim fff As Integer = 0
-
-            End If
         End If
 
     End Sub
