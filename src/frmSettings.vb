@@ -199,7 +199,6 @@ Partial Public Class frmSettings
         Dim provisionalCount As Integer
         Dim strFile As String
         Dim strPath As String
-        Dim strFrom As String
         lblCopiedSoFar.Text = ""
         'Code to export the html files to an alternative folder
         If exportpath = outputpath Then
@@ -207,7 +206,6 @@ Partial Public Class frmSettings
             Exit Sub
         End If
         strFile = ""
-        strFrom = ""
         strPath = ""
 
         provisionalCount = 0
