@@ -132,16 +132,16 @@ Module syvatorMobule
 	End Function
 
 	Sub createHTMLfromText(ByVal outPutfileName As String)
-		Dim CSSData As String = ""
+		Dim cssFile As String = ""
 		If frmmain.lblInputFile.Tag = "" Then
 			MessageBox.Show("No File")
 			Return
 		End If
 
-		' A checked box means no stylesheet. CSSData stays empty, so getCSS returns an empty
+		' A checked box means no stylesheet. cssFile stays empty, so getCSS returns an empty
 		' string.
 		If Not frmmain.chkCSS.Checked Then
-			CSSData = frmmain.lblCSS.Tag + frmmain.lblCSS.Text
+			cssFile = frmmain.lblCSS.Tag + frmmain.lblCSS.Text
 		End If
 
 		Dim inputFile As String = frmmain.lblInputFile.Tag + frmmain.lblInputFile.Text
@@ -152,7 +152,7 @@ Module syvatorMobule
 		f = f.ToUpper
 		t = f + t.Substring(1)
 
-		Dim css As String = getCSS(CSSData)
+		Dim css As String = getCSS(cssFile)
 		Dim data As String = ""
 
 		Dim removeblanks As Boolean = False
@@ -164,9 +164,8 @@ Module syvatorMobule
 		Dim addIndents As Boolean = False
 		If frmmain.chkIndent.Checked Then addIndents = True
 
-		Dim eightSpaces As String = "&nbsp;&nbsp;&nbsp;&nbsp;&nbsp;&nbsp;"
-		Dim lastload As Integer = frmmain.ListBox1.Items.Count - 1
-		Dim indentBit As String = ""
+		Dim indentSpaces As String = "&nbsp;&nbsp;&nbsp;&nbsp;&nbsp;&nbsp;"
+		Dim lastLine As Integer = frmmain.ListBox1.Items.Count - 1
 		Dim firstFind As Boolean = True
 
 		Using outPutStream As New StreamWriter(outPutfileName)
@@ -188,17 +187,17 @@ Module syvatorMobule
 			frmmain.lblProgress.Visible = True
 			' DoEvents lets the UI run during the loop, so the loop reads from a copy to keep a
 			' fixed set of lines. An empty list gives an empty array and no iterations.
-			Dim cltemp(lastload) As Object
-			frmmain.ListBox1.Items.CopyTo(cltemp, 0)
-			For p As Integer = 0 To lastload
+			Dim lines(lastLine) As Object
+			frmmain.ListBox1.Items.CopyTo(lines, 0)
+			For p As Integer = 0 To lastLine
 				System.Windows.Forms.Application.DoEvents()
-				frmmain.lblProgress.Text = p.ToString + " of " + lastload.ToString + Space(10)
+				frmmain.lblProgress.Text = p.ToString + " of " + lastLine.ToString + Space(10)
 				frmmain.lblProgress.Refresh()
-				data = cltemp(p).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
+				data = lines(p).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
 
 
 				If addIndents And firstFind And data <> "" Then
-					data = eightSpaces & data
+					data = indentSpaces & data
 					firstFind = False
 				End If
 				' A blank line becomes a paragraph break and re-arms the indent for the next
@@ -253,7 +252,7 @@ Module syvatorMobule
 			Return
 		End If
 
-		Dim CSSData As String = frmmain.lblCSS.Tag + frmmain.lblCSS.Text
+		Dim cssFile As String = frmmain.lblCSS.Tag + frmmain.lblCSS.Text
 		Dim inputFile As String = frmmain.lblInputFile.Tag + "\" + frmmain.lblInputFile.Text
 
 		Dim t As String = getTitle(inputFile)
@@ -261,7 +260,7 @@ Module syvatorMobule
 		f = f.ToUpper
 		t = f + t.Substring(1)
 
-		Dim css As String = getCSS(CSSData)
+		Dim css As String = getCSS(cssFile)
 		If frmmain.chkCSS.Checked Then css = ""
 
 		Dim data As String = createHTMLfromRTFBox(frmmain.RichTextBox1)
@@ -418,12 +417,12 @@ Module syvatorMobule
 					If Char.IsDigit(c) Then h = (h * 10) + CInt(Char.GetNumericValue(c))
 				Next
 
-				Dim newworkingWidth As Integer = CInt(Compatibility.VB6.TwipsToPixelsX(w))
-				Dim ih As Integer = CInt(Compatibility.VB6.TwipsToPixelsY(h))
+				Dim imageWidth As Integer = CInt(Compatibility.VB6.TwipsToPixelsX(w))
+				Dim imageHeight As Integer = CInt(Compatibility.VB6.TwipsToPixelsY(h))
 
 				' The name and number follow the same scheme getIm uses for saved pictures, so the
 				' page expects the image files in the same folder as the page.
-				HTML += "<img src='" & inputfile & CStr(PictureNo) & ".jpg' width='" & newworkingWidth.ToString & "' height='" & ih.ToString & "'>"
+				HTML += "<img src='" & inputfile & CStr(PictureNo) & ".jpg' width='" & imageWidth.ToString & "' height='" & imageHeight.ToString & "'>"
 				PictureNo = PictureNo + 1
 
 			End If
